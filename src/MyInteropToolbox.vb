@@ -3,7 +3,7 @@ Imports Microsoft.InteropFormTools
 #End Region
 Namespace My
     <Global.Microsoft.VisualBasic.HideModuleName()> _
-    Module MyInteropToolbox
+    Public Module MyInteropToolbox
 #Region "Class-level Declarations"
         ''' <summary>
         ''' Created once when the module initializes; every caller in the process shares this single
